@@ -57,8 +57,8 @@ Friend Module Catalogue
         Return Items.Cast(Of Object).Select(Function(i) CStr(i.Text)).ToArray()
     End Function
 
-    Friend Function Row(ByVal Item As ListViewItem) As String
-        Return String.Join("|", Texts(Item.SubItems))
+    Friend Function Rows(ByVal List As ListView) As String()
+        Return List.Items.Cast(Of ListViewItem).Select(Function(i) String.Join("|", Texts(i.SubItems))).ToArray()
     End Function
 
     ' Raises a control's event as a user's click would, through its protected On... method.

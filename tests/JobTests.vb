@@ -18,7 +18,7 @@ Public Class JobTests
             Window.TC1.SelectTab(3)
             Window.TreeView1.SelectedNode = Window.TreeView1.Nodes(0).Nodes(0)
             Assert.Equal({"CustomerId|int|4|", "CustName|varchar|50|", "SiteId|int|4|Site"},
-                         Window.lsvTableSpec.Items.Cast(Of ListViewItem).Select(AddressOf Row))
+                         Rows(Window.lsvTableSpec))
             Assert.Equal(0, Window.TC1.SelectedIndex)
         End Using
     End Sub
@@ -29,7 +29,7 @@ Public Class JobTests
             Window.TC1.SelectTab(1)
             Window.lsvViews.Items(0).Selected = True
             Raise(Window.lsvViews, "Click")
-            Assert.Equal({"CustomerId|int|4", "CustName|varchar|50"}, Window.lsvViewSpec.Items.Cast(Of ListViewItem).Select(AddressOf Row))
+            Assert.Equal({"CustomerId|int|4", "CustName|varchar|50"}, Rows(Window.lsvViewSpec))
             Assert.Equal(1, Window.TC1.SelectedIndex)
         End Using
     End Sub
@@ -54,7 +54,7 @@ Public Class JobTests
             Window.txtSearch.Text = "ID CUST"
             Window.cmdSearch.PerformClick()
             Assert.Equal({"Customer|CustomerId|int|4|", "Invoice|CustomerId|int|4|Customer"},
-                         Window.lsvSearch.Items.Cast(Of ListViewItem).Select(AddressOf Row))
+                         Rows(Window.lsvSearch))
             Window.txtSearch.Text = ""
             Window.cmdSearch.PerformClick()
             Assert.Equal(2, Window.lsvSearch.Items.Count)
