@@ -39,9 +39,9 @@ Public Class frmMain
 
         cat = ""
         While OleRS.Read
-            ' A new category node is started only when Cat changes, so this relies on the query
-            ' ordering by Cat to keep each category's rows together.
-            If OleRS(0).ToString <> cat Then
+            ' A new category node is started for the first row and when Cat changes, so this relies
+            ' on the query ordering by Cat to keep each category's rows together.
+            If newNode Is Nothing OrElse OleRS(0).ToString <> cat Then
                 newNode = TreeView1.Nodes.Add(OleRS(0).ToString)
                 cat = OleRS(0).ToString
             End If
@@ -198,8 +198,8 @@ Public Class frmMain
             lMaxItem = dbList.Items.Add(ThisFile.Substring(Len(directory) + 1))
             lMaxItem.Tag = ThisFile
             dbVers = GetVersion(ThisFile)
-            ' Versions compare as text, so "5.10" ranks below "5.9".
-            If dbVers > MaxVers Then
+            ' Versions compare by number, so "5.10" ranks above "5.9".
+            If MaxVers = "" OrElse New Version(dbVers) > New Version(MaxVers) Then
                 MaxVers = dbVers
                 dbFile = lMaxItem.Tag
                 ' dbFile holds a full path here, and Path.Combine returns a rooted second argument
@@ -278,7 +278,7 @@ Public Class frmMain
 
         SaveFileDialog1.InitialDirectory = directory
         SaveFileDialog1.DefaultExt = "CSV"
-        SaveFileDialog1.ShowDialog()
+        If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         ExportFileSpec = SaveFileDialog1.FileName
         ' An empty file name means nothing is exported.
         If ExportFileSpec = "" Then Exit Sub

@@ -45,7 +45,7 @@ Friend Module Catalogue
     Friend Function OpenWindow() As frmMain
         If Not Made Then
             Make("SQLDesign57.accdb", "5.7", Rows57, Views57)
-            Make("SQLDesign56.accdb", "5.6", {"Old|Legacy|LegacyId|int|4||1|1"}, {"vLegacy|LegacyId|int|4|1"})
+            Make("SQLDesign56.accdb", "5.6", {"Old|Legacy|LegacyId|int|4||1|1", "|Loose|LooseId|int|4||1|1"}, {"vLegacy|LegacyId|int|4|1"})
             Made = True
         End If
         Dim Window As New frmMain

@@ -68,8 +68,10 @@ Public Class JobTests
             Window.TC1.SelectTab(3)
             Window.dbList.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "SQLDesign56.accdb").Selected = True
             Raise(Window.dbList, "DoubleClick")
-            Assert.Equal({"Old"}, Texts(Window.TreeView1.Nodes))
-            Assert.Equal({"Legacy"}, Texts(Window.TreeView1.Nodes(0).Nodes))
+            ' The first category is empty, and still gets its node.
+            Assert.Equal({"", "Old"}, Texts(Window.TreeView1.Nodes))
+            Assert.Equal({"Loose"}, Texts(Window.TreeView1.Nodes(0).Nodes))
+            Assert.Equal({"Legacy"}, Texts(Window.TreeView1.Nodes(1).Nodes))
             Assert.Equal({"vLegacy"}, Texts(Window.lsvViews.Items))
             Assert.Empty(Window.lsvTableSpec.Items)
             Assert.Equal(0, Window.TC1.SelectedIndex)
@@ -83,18 +85,20 @@ Public Class JobTests
         IO.File.Delete(CsvFile)
         Using Window As frmMain = OpenWindow()
             Window.TC1.SelectTab(3)
+            Using AnswerDialogs(CsvFile, "Save")
+                Window.cmdExport.PerformClick()
+            End Using
+            Assert.Equal({"""Customer"",""CustomerId"",""int"",""4""", """Customer"",""CustName"",""varchar"",""50""",
+                          """Customer"",""SiteId"",""int"",""4""", """Invoice"",""InvoiceId"",""int"",""4""",
+                          """Invoice"",""CustomerId"",""int"",""4""", """Site"",""SiteId"",""int"",""4""", """Site"",""SiteName"",""varchar"",""60"""},
+                         IO.File.ReadAllLines(CsvFile))
+            ' Cancel after an export writes nothing, though the dialog still holds the last name.
+            IO.File.Delete(CsvFile)
             Using AnswerDialogs(Nothing, "Cancel")
                 Window.cmdExport.PerformClick()
             End Using
             Assert.False(IO.File.Exists(CsvFile))
-            Using AnswerDialogs(CsvFile, "Save")
-                Window.cmdExport.PerformClick()
-            End Using
         End Using
-        Assert.Equal({"""Customer"",""CustomerId"",""int"",""4""", """Customer"",""CustName"",""varchar"",""50""",
-                      """Customer"",""SiteId"",""int"",""4""", """Invoice"",""InvoiceId"",""int"",""4""",
-                      """Invoice"",""CustomerId"",""int"",""4""", """Site"",""SiteId"",""int"",""4""", """Site"",""SiteName"",""varchar"",""60"""},
-                     IO.File.ReadAllLines(CsvFile))
     End Sub
 
     <Fact>
