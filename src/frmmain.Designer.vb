@@ -31,7 +31,7 @@ Partial Class frmMain
         Me.FieldName = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.FieldType = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.FieldSize = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
-        Me.FieldLnkedTo = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.FieldLinkedTo = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.Views = New System.Windows.Forms.TabPage()
         Me.SplitContainer4 = New System.Windows.Forms.SplitContainer()
         Me.lsvViews = New System.Windows.Forms.ListView()
@@ -142,7 +142,7 @@ Partial Class frmMain
         '
         'lsvTableSpec
         '
-        Me.lsvTableSpec.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.FieldName, Me.FieldType, Me.FieldSize, Me.FieldLnkedTo})
+        Me.lsvTableSpec.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.FieldName, Me.FieldType, Me.FieldSize, Me.FieldLinkedTo})
         Me.lsvTableSpec.Dock = System.Windows.Forms.DockStyle.Fill
         Me.lsvTableSpec.FullRowSelect = True
         Me.lsvTableSpec.Location = New System.Drawing.Point(0, 0)
@@ -167,10 +167,10 @@ Partial Class frmMain
         Me.FieldSize.Text = "Size"
         Me.FieldSize.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'FieldLnkedTo
+        'FieldLinkedTo
         '
-        Me.FieldLnkedTo.Text = "Linked To"
-        Me.FieldLnkedTo.Width = 170
+        Me.FieldLinkedTo.Text = "Linked To"
+        Me.FieldLinkedTo.Width = 170
         '
         'Views
         '
@@ -483,7 +483,7 @@ Partial Class frmMain
     Friend WithEvents FieldName As System.Windows.Forms.ColumnHeader
     Friend WithEvents FieldType As System.Windows.Forms.ColumnHeader
     Friend WithEvents FieldSize As System.Windows.Forms.ColumnHeader
-    Friend WithEvents FieldLnkedTo As System.Windows.Forms.ColumnHeader
+    Friend WithEvents FieldLinkedTo As System.Windows.Forms.ColumnHeader
     Friend WithEvents SplitContainer2 As System.Windows.Forms.SplitContainer
     Friend WithEvents lsvSearch As System.Windows.Forms.ListView
     Friend WithEvents SplitContainer3 As System.Windows.Forms.SplitContainer
