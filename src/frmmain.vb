@@ -187,7 +187,7 @@ Public Class frmMain
     Private Sub GetdbFiles()
         Dim AllFiles() As String
         Dim ThisFile As String
-        Dim lMaxItem As System.Windows.Forms.ListViewItem
+        Dim lItem As System.Windows.Forms.ListViewItem
 
         Dim dbVers As String
         Dim MaxVers As String = ""
@@ -195,13 +195,13 @@ Public Class frmMain
         For Each ThisFile In AllFiles
             ' The list shows the path without the directory and its separator, while Tag keeps the
             ' full path.
-            lMaxItem = dbList.Items.Add(ThisFile.Substring(Len(directory) + 1))
-            lMaxItem.Tag = ThisFile
+            lItem = dbList.Items.Add(ThisFile.Substring(Len(directory) + 1))
+            lItem.Tag = ThisFile
             dbVers = GetVersion(ThisFile)
             ' Versions compare by number, so "5.10" ranks above "5.9".
             If MaxVers = "" OrElse New Version(dbVers) > New Version(MaxVers) Then
                 MaxVers = dbVers
-                dbFile = lMaxItem.Tag
+                dbFile = lItem.Tag
                 ' dbFile holds a full path here, and Path.Combine returns a rooted second argument
                 ' unchanged.
                 sFile = IO.Path.Combine(directory, dbFile)
