@@ -224,7 +224,7 @@ Public Class frmMain
         TC1.SelectTab(0)
 
     End Sub
-    Private Function GetVersion(ByVal svFile As Object) As String
+    Private Function GetVersion(ByVal svFile As String) As String
         Dim oleconx As System.Data.OleDb.OleDbConnection
         Dim olecmd As System.Data.OleDb.OleDbCommand
         Dim oleBuilder As New System.Data.OleDb.OleDbConnectionStringBuilder
